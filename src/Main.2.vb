@@ -195,13 +195,6 @@ Partial Public Class Main
             Return -1
         End If
     End Function
-
-    '   再生モード
-    Private Enum emPlayMode
-        ログモード
-        GPSモード
-        MovieLogモード
-    End Enum
 #End Region
 
 End Class

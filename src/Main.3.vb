@@ -4,19 +4,6 @@ Imports ValneLin.MoviePlayManager
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    Private Enum emPlayMode
-        ''' <summary>
-        ''' 通常　上に日付順でリストされた順番で再生していくモード
-        ''' </summary>
-        ''' <remarks></remarks>
-        NormalPlay = 1
-        ''' <summary>
-        ''' 事象　表示する情報や動画を事象別に絞って再生するモード
-        ''' </summary>
-        ''' <remarks></remarks>
-        EventPlay = 2
-    End Enum
-
     ''' <summary>
     ''' Builds 30 segments, each 8 px wide, so a graph spans 240 px: segment 0 covers 0 to 8 and
     ''' segment 29 covers 232 to 240. Y starts at -1, the same value the tick uses for no data.
@@ -72,17 +59,13 @@ Partial Public Class Main
         ShapeContainer2.Shapes.AddRange(GSensorZGridLines.ToArray)
     End Sub
 
-    Private Property SpeedPulseBase As Integer
-    Private Property SpeedType As Integer
-    Private Property GPSStatus As Boolean
-
     ''' <summary>
     ''' While Playing, this refreshes every display from the record at the current second. While
     ''' Paused, it resumes play, so anything that pauses must also stop this timer.
     ''' </summary>
     Private Sub PlayTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlayTimer.Tick
 
-        If objMoviePlayManager.PlayState = MoviePlayManager.emPlayState.Playing Then
+        If objMoviePlayManager.PlayState = emPlayState.Playing Then
             '動画再生中
 
             '現在の再生中の動画が経路情報管理に登録されているか？
@@ -262,7 +245,7 @@ Partial Public Class Main
                     Next
                 End If
             End If
-        ElseIf objMoviePlayManager.PlayState = MoviePlayManager.emPlayState.Paused Then
+        ElseIf objMoviePlayManager.PlayState = emPlayState.Paused Then
             objMoviePlayManager.Play(Nothing, DateTime.MinValue)
         End If
     End Sub
@@ -271,7 +254,7 @@ Partial Public Class Main
         If PlayTimer.Enabled = False Then
             PlayTimer.Start()
         End If
-        If objMoviePlayManager.PlayState = MoviePlayManager.emPlayState.Paused Then
+        If objMoviePlayManager.PlayState = emPlayState.Paused Then
             objMoviePlayManager.Play(Nothing, DateTime.MinValue)
         End If
         btnStart.ImageIndex = 1
@@ -291,8 +274,6 @@ Partial Public Class Main
         btnPlayFast.Enabled = False
         btnPlayPrev.Enabled = False
     End Sub
-
-    Private Property objMoviePlayManager As MoviePlayManager
 
     Private Sub gridFileList_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles gridFileList.CellMouseClick
         If e.RowIndex < 0 Then
@@ -374,7 +355,7 @@ Partial Public Class Main
     ''' then. The handler removes itself, so it is never attached twice.
     ''' </summary>
     Private Sub trkBarPlayProgress_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trkBarPlayProgress.MouseDown
-        If objMoviePlayManager IsNot Nothing AndAlso objMoviePlayManager.PlayState = MoviePlayManager.emPlayState.Playing Then
+        If objMoviePlayManager IsNot Nothing AndAlso objMoviePlayManager.PlayState = emPlayState.Playing Then
             objMoviePlayManager.Pause()
             AddHandler trkBarPlayProgress.MouseUp, AddressOf trkBarPlayProgress_MouseUp
         End If

@@ -257,6 +257,11 @@ Partial Public Class Main
         BeforeAndAfterPlayPoint
         ''' <summary>Stop</summary>
         [Stop]
+        ''' <summary>
+        ''' 事象　表示する情報や動画を事象別に絞って再生するモード
+        ''' </summary>
+        ''' <remarks></remarks>
+        EventPlay
     End Enum
 
 #End Region

@@ -8,8 +8,6 @@ Partial Public Class Main
 #Region "変数"
     Private Const MaxMapSize As Integer = 19
 
-    Private WithEvents objMoviePlayManager As MoviePlayManager
-
     Private Sub Main_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             '再生中のフォント取得
