@@ -8,7 +8,7 @@ Public Class ASFMoviePlayManager
     Private PlayStateCheckHandle As System.Threading.Thread
     Private _CurrentDriveLog As LogLoader.DriveLog
     Private objPanel As Panel = New Panel
-    Private _rate As Integer
+    Private _rate As Integer = 1
 
     Private timer As System.Windows.Forms.Timer = New System.Windows.Forms.Timer
     Private timerTime As DateTime = New DateTime
@@ -120,6 +120,12 @@ Public Class ASFMoviePlayManager
             wkVideoWindow2.Owner = _Parent.Handle.ToInt32
 
             _CurrentDriveLog = wkDriveLog
+
+            ' 開始位置のセット: one record a second, so the records before StartPosition give the
+            ' second to start from.
+            If StartPosition >= wkDriveLog.LogStartTime And StartPosition <= wkDriveLog.LogEndTime Then
+                CType(Grp, IMediaPosition).CurrentPosition = wkDriveLog.DriveLogRecords.Count(Function(wkRecord) wkRecord.DriveTime < StartPosition)
+            End If
         End If
 
         ' The watcher thread ends on its own once the graph is no longer playing (see

@@ -18,7 +18,9 @@ Partial Public Class Main
             stFile.Write(My.Resources._7barSP, 0, My.Resources._7barSP.Length)
             stFile.Close()
             fontCollection.AddFontFile(tempPath)
-            Me.lblSpeed.Font = New Drawing.Font(fontCollection.Families(0), Me.lblSpeed.Font.Size, Me.lblSpeed.Font.Unit)
+            ' Mono's libgdiplus draws a private family's glyphs only when the font is asked for by
+            ' its family name, so the name read from the collection is used.
+            Me.lblSpeed.Font = New Drawing.Font(fontCollection.Families(0).Name, Me.lblSpeed.Font.Size, Me.lblSpeed.Font.Unit)
 
             'マップの設定
             If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable Then

@@ -15,7 +15,7 @@ Public Class LogFolder
     ''' <summary>
     ''' One log line: date, time, position, G values, GPS speed, winkers, brake, then extra fields.
     ''' </summary>
-    Public Shared Function Line(ByVal wkTime As Date, ByVal intSpeed As Integer, Optional ByVal strLat As String = "N3541.2000", Optional ByVal strLng As String = "E13945.6000", Optional ByVal strG As String = "0.10 0.20 0.30", Optional ByVal strSignals As String = "_ _ _", Optional ByVal strExtra As String = "") As String
+    Public Shared Function Line(ByVal wkTime As Date, ByVal intSpeed As Integer, Optional ByVal strLat As String = "N3541.2000", Optional ByVal strLng As String = "E13945.6000", Optional ByVal strG As String = "55 0 -55", Optional ByVal strSignals As String = "_ _ _", Optional ByVal strExtra As String = "") As String
         Dim strLine As String = wkTime.ToString("yyyy\/MM\/dd HH:mm:ss") & " " & strLat & " " & strLng & " " & strG & " " & intSpeed & " " & strSignals
         If strExtra <> "" Then strLine &= " " & strExtra
         Return strLine
@@ -114,7 +114,7 @@ Public Module UI
     Private Sub CloseTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles CloseTimer.Tick
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If frm.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(frm.Controls.Cast(Of Control).Select(Function(c) c.Text).Aggregate("", Function(a, b) a & " " & b) & " " & frm.Text)
+                Messages.Add(frm.Text & ": " & GetPrivate(frm, "msgbox_text"))
                 frm.Close()
             ElseIf frm.Modal AndAlso OnDialog IsNot Nothing Then
                 Dim wkOnDialog As Action(Of Form) = OnDialog

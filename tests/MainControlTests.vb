@@ -1,0 +1,83 @@
+Public Class MainControlTests
+    Implements IDisposable
+
+    Private Folder As New LogFolder
+    Private frm As Main
+
+    Private Function Open(ByVal strExt As String) As Main
+        Dim intSpeeds() As Integer = {30, 30, 50, 50, 50, 50, 50, 30}
+        Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, intSpeeds, strExt, True, "0 _ 40")
+        Folder.AddLog("20240102", #1/1/2024 10:00:09 AM#, LogFolder.Speeds(6, 20), strExt, True, "0 _ 40")
+        Settings.DirectoryHistory1 = Folder.Path
+        frm = StartMain()
+        Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
+        Return frm
+    End Function
+
+    Private ReadOnly Property Player As MoviePlayManager
+        Get
+            Return GetPrivate(frm, "objMoviePlayManager")
+        End Get
+    End Property
+
+    ' Job 4: play/pause, fast forward, rewind, next and previous clip and the track bar, for both
+    ' players.
+    <Theory>
+    <InlineData(".asf")>
+    <InlineData(".mov")>
+    Public Sub PlayControlsDriveThePlayer(ByVal strExt As String)
+        Open(strExt)
+        frm.btnStart.PerformClick()
+        Assert.Equal(emPlayState.Paused, Player.PlayState)
+        Assert.Equal(0, frm.btnStart.ImageIndex)
+        frm.btnStart.PerformClick()
+        Assert.Equal(emPlayState.Playing, Player.PlayState)
+        frm.btnPlayFast.PerformClick()
+        Assert.Equal(5.0, Player.GetPlayRate())
+        frm.btnPlayFast.PerformClick()
+        Assert.Equal(10.0, Player.GetPlayRate())
+        frm.btnPlayPrev.PerformClick()
+        Assert.Equal(-5.0, Player.GetPlayRate())
+        frm.btnNextPlay.PerformClick()
+        Assert.EndsWith("20240102.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        Assert.Equal(1.0, Player.GetPlayRate())
+        frm.btnPrevPlay.PerformClick()
+        Assert.EndsWith("20240101.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        frm.trkBarPlayProgress.Value = 4
+        CallPrivate(frm, "trkBarPlayProgress_Scroll", frm.trkBarPlayProgress, EventArgs.Empty)
+        Assert.Equal(4, Player.GetCurrentPosition())
+    End Sub
+
+    ' Job 5: a file row plays its clip; an event row plays from the event time (.mov: less
+    ' AlertBackwardSecond).
+    <Theory>
+    <InlineData(".asf", 7)>
+    <InlineData(".mov", 2)>
+    Public Sub GridRowsJumpToClipAndEvent(ByVal strExt As String, ByVal intPosition As Integer)
+        Open(strExt)
+        Dim e As New DataGridViewCellMouseEventArgs(0, 1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        CallPrivate(frm, "gridFileList_CellMouseClick", frm.gridFileList, e)
+        Assert.EndsWith("20240102.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        ' Row 1 of the speed gap grid: the slow-down at 10:00:07.
+        CallPrivate(frm, "gridSpeedGapEventList_CellMouseClick", frm.gridSpeedGapEventList, e)
+        Assert.EndsWith("20240101.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        Assert.Equal(intPosition, Player.GetCurrentPosition())
+    End Sub
+
+    ' Job 14: a folder mixing IR1000 and IR2000 logs is refused with its message.
+    <Fact>
+    Public Sub MixedRecorderTypesAreRefused()
+        Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, LogFolder.Speeds(3, 30), ".asf")
+        Folder.AddLog("20240102", #1/1/2024 11:00:00 AM#, LogFolder.Speeds(3, 30), ".mov")
+        Settings.DirectoryHistory1 = Folder.Path
+        frm = StartMain()
+        Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
+        Assert.Contains(Messages, Function(m) m.Contains("機種の異なるドライブログ"))
+        Assert.Equal(0, frm.gridFileList.Rows.Count)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If frm IsNot Nothing Then frm.Close()
+        Settings.Reset()
+    End Sub
+End Class
