@@ -382,7 +382,10 @@ Partial Public Class Main
         If MapSize <= MaxMapSize And MapSize >= 1 Then
             My.Settings.MapSize = MapSize
 
-            wbMaps.Document.InvokeScript("setMapSize", New Object() {My.Settings.MapSize})
+            ' As in setGLatLng, the page is told only once it is loaded.
+            If wbMaps.Document IsNot Nothing Then
+                wbMaps.Document.InvokeScript("setMapSize", New Object() {My.Settings.MapSize})
+            End If
         End If
     End Sub
 

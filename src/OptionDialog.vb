@@ -47,6 +47,17 @@ Public Class OptionDialog
         End If
     End Sub
 
+    ''' <summary>
+    ''' 保存先フォルダの選択: the chosen folder goes into the box, and OK saves it.
+    ''' </summary>
+    Private Sub btnOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenFolder.Click
+        Using objFolderBrowserDialog As New FolderBrowserDialog
+            If objFolderBrowserDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                txtSaveDataDir.Text = objFolderBrowserDialog.SelectedPath
+            End If
+        End Using
+    End Sub
+
     Private Sub cmbDefaultSpeedPulseBase_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDefaultSpeedPulseBase.SelectedIndexChanged
 
     End Sub

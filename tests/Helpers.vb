@@ -119,7 +119,8 @@ Public Module UI
             ElseIf frm.Modal AndAlso OnDialog IsNot Nothing Then
                 Dim wkOnDialog As Action(Of Form) = OnDialog
                 OnDialog = Nothing
-                wkOnDialog(frm)
+                ' Run from the dialog's own message loop, so the timer keeps closing message boxes.
+                frm.BeginInvoke(Sub() wkOnDialog(frm))
             End If
         Next
     End Sub
@@ -134,6 +135,26 @@ Public Module UI
             Threading.Thread.Sleep(20)
         End While
     End Sub
+
+    ''' <summary>
+    ''' Two clips of one trip (the second starts right after the first ends) with a speed-up, a
+    ''' slow-down and a speed-over run, opened from the history combo.
+    ''' </summary>
+    Public Function OpenTrip(ByVal Folder As LogFolder, Optional ByVal strExt As String = ".asf") As Main
+        Dim intSpeeds() As Integer = {30, 30, 50, 50, 50, 50, 50, 30}
+        ' Pulse counts: field 11 for IR1000, field 12 after the gear for IR2000.
+        Dim strPulse As String = If(strExt = ".asf", "40", "_ 40")
+        Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, intSpeeds, strExt, True, strPulse)
+        Folder.AddLog("20240102", #1/1/2024 10:00:09 AM#, LogFolder.Speeds(6, 20), strExt, True, strPulse)
+        Settings.DirectoryHistory1 = Folder.Path
+        Dim frm As Main = StartMain()
+        Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
+        Return frm
+    End Function
+
+    Public Function Player(ByVal frm As Main) As MoviePlayManager
+        Return GetPrivate(frm, "objMoviePlayManager")
+    End Function
 
     ''' <summary>
     ''' A shown Main form started with the given trip numbers.

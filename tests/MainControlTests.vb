@@ -4,48 +4,32 @@ Public Class MainControlTests
     Private Folder As New LogFolder
     Private frm As Main
 
-    Private Function Open(ByVal strExt As String) As Main
-        Dim intSpeeds() As Integer = {30, 30, 50, 50, 50, 50, 50, 30}
-        Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, intSpeeds, strExt, True, "0 _ 40")
-        Folder.AddLog("20240102", #1/1/2024 10:00:09 AM#, LogFolder.Speeds(6, 20), strExt, True, "0 _ 40")
-        Settings.DirectoryHistory1 = Folder.Path
-        frm = StartMain()
-        Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
-        Return frm
-    End Function
-
-    Private ReadOnly Property Player As MoviePlayManager
-        Get
-            Return GetPrivate(frm, "objMoviePlayManager")
-        End Get
-    End Property
-
     ' Job 4: play/pause, fast forward, rewind, next and previous clip and the track bar, for both
     ' players.
     <Theory>
     <InlineData(".asf")>
     <InlineData(".mov")>
     Public Sub PlayControlsDriveThePlayer(ByVal strExt As String)
-        Open(strExt)
+        frm = OpenTrip(Folder, strExt)
         frm.btnStart.PerformClick()
-        Assert.Equal(emPlayState.Paused, Player.PlayState)
+        Assert.Equal(emPlayState.Paused, Player(frm).PlayState)
         Assert.Equal(0, frm.btnStart.ImageIndex)
         frm.btnStart.PerformClick()
-        Assert.Equal(emPlayState.Playing, Player.PlayState)
+        Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
         frm.btnPlayFast.PerformClick()
-        Assert.Equal(5.0, Player.GetPlayRate())
+        Assert.Equal(5.0, Player(frm).GetPlayRate())
         frm.btnPlayFast.PerformClick()
-        Assert.Equal(10.0, Player.GetPlayRate())
+        Assert.Equal(10.0, Player(frm).GetPlayRate())
         frm.btnPlayPrev.PerformClick()
-        Assert.Equal(-5.0, Player.GetPlayRate())
+        Assert.Equal(-5.0, Player(frm).GetPlayRate())
         frm.btnNextPlay.PerformClick()
-        Assert.EndsWith("20240102.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
-        Assert.Equal(1.0, Player.GetPlayRate())
+        Assert.EndsWith("20240102.txt", Player(frm).GetCurrentDriveLog().DriveLogFilePath)
+        Assert.Equal(1.0, Player(frm).GetPlayRate())
         frm.btnPrevPlay.PerformClick()
-        Assert.EndsWith("20240101.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        Assert.EndsWith("20240101.txt", Player(frm).GetCurrentDriveLog().DriveLogFilePath)
         frm.trkBarPlayProgress.Value = 4
         CallPrivate(frm, "trkBarPlayProgress_Scroll", frm.trkBarPlayProgress, EventArgs.Empty)
-        Assert.Equal(4, Player.GetCurrentPosition())
+        Assert.Equal(4, Player(frm).GetCurrentPosition())
     End Sub
 
     ' Job 5: a file row plays its clip; an event row plays from the event time (.mov: less
@@ -54,14 +38,14 @@ Public Class MainControlTests
     <InlineData(".asf", 7)>
     <InlineData(".mov", 2)>
     Public Sub GridRowsJumpToClipAndEvent(ByVal strExt As String, ByVal intPosition As Integer)
-        Open(strExt)
+        frm = OpenTrip(Folder, strExt)
         Dim e As New DataGridViewCellMouseEventArgs(0, 1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         CallPrivate(frm, "gridFileList_CellMouseClick", frm.gridFileList, e)
-        Assert.EndsWith("20240102.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
+        Assert.EndsWith("20240102.txt", Player(frm).GetCurrentDriveLog().DriveLogFilePath)
         ' Row 1 of the speed gap grid: the slow-down at 10:00:07.
         CallPrivate(frm, "gridSpeedGapEventList_CellMouseClick", frm.gridSpeedGapEventList, e)
-        Assert.EndsWith("20240101.txt", Player.GetCurrentDriveLog().DriveLogFilePath)
-        Assert.Equal(intPosition, Player.GetCurrentPosition())
+        Assert.EndsWith("20240101.txt", Player(frm).GetCurrentDriveLog().DriveLogFilePath)
+        Assert.Equal(intPosition, Player(frm).GetCurrentPosition())
     End Sub
 
     ' Job 14: a folder mixing IR1000 and IR2000 logs is refused with its message.

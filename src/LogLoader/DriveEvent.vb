@@ -260,7 +260,8 @@ Public Class DriveEvent
 
         Try
             Dim oSw As New StreamWriter(strSavePath, True)
-            oSw.WriteLine(strLine)
+            ' LoadDriveEvents splits lines at CR, so the line ends with CR LF on every platform.
+            oSw.Write(strLine & vbCrLf)
             oSw.Close()
         Catch ex As Exception
 
