@@ -45,7 +45,7 @@ Public Class LogFolder
 
     Public Shared Sub MakeMovie(ByVal strPath As String, ByVal intSeconds As Integer)
         Dim strFormat As String = If(strPath.EndsWith(".asf"), "asf", "mov")
-        Using p As Process = Process.Start(New ProcessStartInfo("ffmpeg", "-v error -y -f lavfi -i color=c=gray:s=64x48:r=5:d=" & intSeconds & " -f " & strFormat & " """ & strPath & """") With {.UseShellExecute = False})
+        Using p As Process = Process.Start(New ProcessStartInfo("ffmpeg", "-v error -y -f lavfi -i color=c=gray:s=64x48:r=5:d=" & intSeconds & " -f lavfi -i anullsrc=r=8000:cl=mono -t " & intSeconds & " -f " & strFormat & " """ & strPath & """") With {.UseShellExecute = False})
             p.WaitForExit()
         End Using
     End Sub
@@ -61,6 +61,8 @@ End Class
 ''' </summary>
 Public Module UI
     Public Messages As New List(Of String)
+    ''' <summary>The answer given to the message boxes; None just closes them.</summary>
+    Public MessageAnswer As DialogResult = DialogResult.None
 
     Friend ReadOnly Property Settings As ValneLin.My.MySettings
         Get
@@ -115,7 +117,7 @@ Public Module UI
         For Each frm As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If frm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(frm.Text & ": " & GetPrivate(frm, "msgbox_text"))
-                frm.Close()
+                If MessageAnswer = DialogResult.None Then frm.Close() Else frm.DialogResult = MessageAnswer
             ElseIf frm.Modal AndAlso OnDialog IsNot Nothing Then
                 Dim wkOnDialog As Action(Of Form) = OnDialog
                 OnDialog = Nothing
@@ -140,7 +142,7 @@ Public Module UI
     ''' Two clips of one trip (the second starts right after the first ends) with a speed-up, a
     ''' slow-down and a speed-over run, opened from the history combo.
     ''' </summary>
-    Public Function OpenTrip(ByVal Folder As LogFolder, Optional ByVal strExt As String = ".asf") As Main
+    Public Function OpenTrip(ByVal Folder As LogFolder, Optional ByVal strExt As String = ".asf", Optional ByVal wkBeforeOpen As Action = Nothing) As Main
         Dim intSpeeds() As Integer = {30, 30, 50, 50, 50, 50, 50, 30}
         ' Pulse counts: field 11 for IR1000, field 12 after the gear for IR2000.
         Dim strPulse As String = If(strExt = ".asf", "40", "_ 40")
@@ -148,6 +150,7 @@ Public Module UI
         Folder.AddLog("20240102", #1/1/2024 10:00:09 AM#, LogFolder.Speeds(6, 20), strExt, True, strPulse)
         Settings.DirectoryHistory1 = Folder.Path
         Dim frm As Main = StartMain()
+        If wkBeforeOpen IsNot Nothing Then wkBeforeOpen()
         Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
         Return frm
     End Function
@@ -167,3 +170,26 @@ Public Module UI
         Return frm
     End Function
 End Module
+
+''' <summary>
+''' The EventParam thresholds as declared, for LoadFromObject; and a registry without them.
+''' </summary>
+Public Class DefaultThresholds
+    Public AccelSpeedGapS As Integer = 15, AccelSpeedGapM As Integer = 20, AccelSpeedGapL As Integer = 25
+    Public BrakeSpeedGapS As Integer = 10, BrakeSpeedGapM As Integer = 15, BrakeSpeedGapL As Integer = 20
+    Public SpeedGapScoreWeight As Double = 1
+    Public GSensorXGapS As Double = 0.6, GSensorXGapM As Double = 0.75, GSensorXGapL As Double = 0.9
+    Public IsGSensorSameValues As Boolean = False
+    Public GSensorYGapS As Double = 0.6, GSensorYGapM As Double = 0.75, GSensorYGapL As Double = 0.9
+    Public GSensorZGapS As Double = 0.7, GSensorZGapM As Double = 0.85, GSensorZGapL As Double = 1
+    Public GSensorGapScoreWeight As Double = 1
+    Public LimitSpeed As Integer = 40, SpeedOverJudgeCount As Integer = 3
+    Public SpeedOrverLevelS As Integer = 0, SpeedOrverLevelM As Integer = 50, SpeedOrverLevelL As Integer = 100
+    Public SpeedOrverScoreWeight As Double = 1
+    Public ScoreSettingS As Integer = 1, ScoreSettingM As Integer = 2, ScoreSettingL As Integer = 3
+
+    Public Shared Sub Restore()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\IRecoManager", False)
+        EventParam.LoadFromObject(New DefaultThresholds)
+    End Sub
+End Class

@@ -18,13 +18,11 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:97
   sleep 2
 fi
-set +e
-mono "$runner" tests/bin/Release/ValneLin.Tests.dll -parallel none -noshadow -noappdomain | tee "$HOME/xunit.log"
-status=${PIPESTATUS[0]}
-set -e
-total=$(grep -o 'Total: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*')
-failed=$(grep -o 'Failed: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*')
-errors=$(grep -o 'Errors: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*')
+# The result is read from the runner's summary: Mono may still fail in a finalizer at exit.
+mono "$runner" tests/bin/Release/ValneLin.Tests.dll -parallel none -noshadow -noappdomain | tee "$HOME/xunit.log" || true
+total=$(grep -o 'Total: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
+failed=$(grep -o 'Failed: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
+errors=$(grep -o 'Errors: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
 failed=$(( ${failed:-0} + ${errors:-0} ))
 echo "$(( ${total:-0} - failed )) passed, $failed failed"
-exit $status
+[ "${total:-0}" -gt 0 ] && [ "$failed" -eq 0 ]
