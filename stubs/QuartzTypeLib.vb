@@ -53,10 +53,10 @@ Namespace Global.QuartzTypeLib
         Private _DestinationPosition As Rectangle
 
         Public Sub RenderFile(ByVal strFilename As String) Implements FilgraphManager.RenderFile
-            If Not IO.File.Exists(strFilename) Then
-                Throw New Runtime.InteropServices.COMException("Cannot render the file.", -2147220968)
-            End If
             _Clock = New ValneLin.MediaClock(strFilename)
+            If _Clock.Duration <= 0 Then
+                Throw New Runtime.InteropServices.COMException("The file format is invalid.", -2147220945)
+            End If
         End Sub
 
         Public Sub Run() Implements FilgraphManager.Run
