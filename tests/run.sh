@@ -5,7 +5,7 @@ set -eu
 cd "$(dirname "$0")/.."
 export DEBIAN_FRONTEND=noninteractive
 apt-get update -qq >/dev/null
-apt-get install -y -qq mono-complete libgdiplus xvfb xauth fonts-ipafont-gothic fonts-dseg ffmpeg >/dev/null
+apt-get install -y -qq mono-complete libgdiplus xvfb xauth fonts-ipafont-gothic fonts-dseg ffmpeg xdotool >/dev/null
 dotnet build tests/ValneLin.Tests.vbproj -c Release -nologo -v q
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 export MONO_IOMAP=all
