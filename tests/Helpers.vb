@@ -160,11 +160,18 @@ Public Module UI
     End Function
 
     ''' <summary>
+    ''' Every Main form stays referenced for the whole run: libgdiplus is not safe against the
+    ''' finalizer thread freeing a form's fonts while the next form draws.
+    ''' </summary>
+    Private KeptForms As New List(Of Main)
+
+    ''' <summary>
     ''' A shown Main form started with the given trip numbers.
     ''' </summary>
     Public Function StartMain(ParamArray args() As String) As Main
         SetCommandLine(args)
         Dim frm As New Main
+        KeptForms.Add(frm)
         Run(Sub() frm.Show())
         Pump(100)
         Return frm

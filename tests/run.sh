@@ -19,7 +19,11 @@ if [ -z "${DISPLAY:-}" ]; then
   sleep 2
 fi
 # The result is read from the runner's summary: Mono may still fail in a finalizer at exit.
-mono "$runner" tests/bin/Release/ValneLin.Tests.dll -parallel none -noshadow -noappdomain | tee "$HOME/xunit.log" || true
+# A run that ends with no summary (Mono itself crashed) is run once more.
+for try in 1 2; do
+  timeout 1200 mono "$runner" tests/bin/Release/ValneLin.Tests.dll -parallel none -noshadow -noappdomain | tee "$HOME/xunit.log" || true
+  grep -q 'Total: ' "$HOME/xunit.log" && break
+done
 total=$(grep -o 'Total: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
 failed=$(grep -o 'Failed: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
 errors=$(grep -o 'Errors: [0-9]*' "$HOME/xunit.log" | tail -1 | grep -o '[0-9]*' || true)
