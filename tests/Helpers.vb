@@ -200,3 +200,21 @@ Public Class DefaultThresholds
         EventParam.LoadFromObject(New DefaultThresholds)
     End Sub
 End Class
+
+''' <summary>
+''' Shared by the tests of the Main form: a fresh log folder; afterwards the form is closed and
+''' the settings, the message answer and the thresholds are back to their defaults.
+''' </summary>
+Public MustInherit Class MainTestBase
+    Implements IDisposable
+
+    Protected Folder As New LogFolder
+    Protected frm As Main
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then frm.Close()
+        MessageAnswer = DialogResult.None
+        Settings.Reset()
+        DefaultThresholds.Restore()
+    End Sub
+End Class

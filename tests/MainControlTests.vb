@@ -1,8 +1,5 @@
 Public Class MainControlTests
-    Implements IDisposable
-
-    Private Folder As New LogFolder
-    Private frm As Main
+    Inherits MainTestBase
 
     ' Job 4: play/pause, fast forward, rewind, next and previous clip and the track bar, for both
     ' players.
@@ -58,10 +55,5 @@ Public Class MainControlTests
         Run(Sub() frm.cmbOpenFileName.SelectedIndex = 0)
         Assert.Contains(Messages, Function(m) m.Contains("機種の異なるドライブログ"))
         Assert.Equal(0, frm.gridFileList.Rows.Count)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If frm IsNot Nothing Then frm.Close()
-        Settings.Reset()
     End Sub
 End Class

@@ -1,10 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class MainDialogTests
-    Implements IDisposable
-
-    Private Folder As New LogFolder
-    Private frm As Main
+    Inherits MainTestBase
 
     Private ReadOnly Property Drives As Drive()
         Get
@@ -84,10 +81,5 @@ Public Class MainDialogTests
         wkTimer.Start()
         d.btnOpenFolder.PerformClick()
         wkTimer.Dispose()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If frm IsNot Nothing Then frm.Close()
-        Settings.Reset()
     End Sub
 End Class

@@ -1,10 +1,7 @@
 Imports Microsoft.Win32
 
 Public Class MainFeatureTests
-    Implements IDisposable
-
-    Private Folder As New LogFolder
-    Private frm As Main
+    Inherits MainTestBase
 
     ' Job 8: the thresholds are shown and saved to the registry, and the open folder is reloaded
     ' with them.
@@ -173,12 +170,5 @@ Public Class MainFeatureTests
         frm.CloseMenu.PerformClick()
         Assert.True(frm.IsDisposed)
         Assert.Equal(emPlayState.Unloaded, Player(frm).PlayState)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then frm.Close()
-        MessageAnswer = DialogResult.None
-        Settings.Reset()
-        DefaultThresholds.Restore()
     End Sub
 End Class

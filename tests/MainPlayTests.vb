@@ -1,8 +1,5 @@
 Public Class MainPlayTests
-    Implements IDisposable
-
-    Private Folder As New LogFolder
-    Private frm As Main
+    Inherits MainTestBase
 
     ' Job 2: a folder picked from the history combo is grouped into one trip, listed, its events
     ' detected, the pulse base estimated, the history kept and the first clip started.
@@ -50,10 +47,5 @@ Public Class MainPlayTests
         Dim speedLines = frm.ShapeContainer1.Shapes
         Assert.Equal(frm.pnlSpeedGrid.Height - 50 - 1, speedLines(15).Y1)
         Assert.Equal(-1, speedLines(0).Y1)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If frm IsNot Nothing Then frm.Close()
-        Settings.Reset()
     End Sub
 End Class

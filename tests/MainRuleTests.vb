@@ -1,8 +1,9 @@
 Public Class MainRuleTests
-    Implements IDisposable
+    Inherits MainTestBase
 
-    Private Folder As New LogFolder
-    Private frm As Main = StartMain()
+    Public Sub New()
+        frm = StartMain()
+    End Sub
 
     ' The pulse base estimate: the preset nearest the GPS speed, the default when no record
     ' qualifies, -1 without pulses.
@@ -30,10 +31,5 @@ Public Class MainRuleTests
         CallPrivate(frm, "OpenLogFiles", Folder.Path)
         CallPrivate(frm, "OpenLogFiles", objOther.Path)
         Assert.Equal({objOther.Path, Folder.Path, "a", "b", "d"}, Enumerable.Range(1, 5).Select(Function(i) Settings("DirectoryHistory" & i)))
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        frm.Close()
-        Settings.Reset()
     End Sub
 End Class

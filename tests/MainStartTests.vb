@@ -1,7 +1,5 @@
 Public Class MainStartTests
-    Implements IDisposable
-
-    Private Folder As New LogFolder
+    Inherits MainTestBase
 
     ' Job 1: the viewer starts with its history, the 7-segment speed font, the graph lines and the
     ' map page.
@@ -10,20 +8,12 @@ Public Class MainStartTests
         Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, LogFolder.Speeds(3, 30))
         Settings.DirectoryHistory1 = Folder.Path
         Settings.DirectoryHistory2 = Folder.Path & "-gone"
-        Dim frm As Main = StartMain()
-        Try
-            Assert.Equal(New Object() {Folder.Path}, frm.cmbOpenFileName.Items.Cast(Of Object).ToArray())
-            Assert.StartsWith("DSEG7", frm.lblSpeed.Font.FontFamily.Name)
-            Assert.Equal(30, frm.ShapeContainer1.Shapes.Count)
-            Assert.Equal(90, frm.ShapeContainer2.Shapes.Count)
-            Assert.Contains("setMapCenter", ValneLin.My.Resources.form)
-            Assert.Empty(Messages)
-        Finally
-            frm.Close()
-        End Try
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Settings.Reset()
+        frm = StartMain()
+        Assert.Equal(New Object() {Folder.Path}, frm.cmbOpenFileName.Items.Cast(Of Object).ToArray())
+        Assert.StartsWith("DSEG7", frm.lblSpeed.Font.FontFamily.Name)
+        Assert.Equal(30, frm.ShapeContainer1.Shapes.Count)
+        Assert.Equal(90, frm.ShapeContainer2.Shapes.Count)
+        Assert.Contains("setMapCenter", ValneLin.My.Resources.form)
+        Assert.Empty(Messages)
     End Sub
 End Class
