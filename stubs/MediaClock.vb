@@ -39,12 +39,6 @@ Friend Class MediaClock
         End Set
     End Property
 
-    Public ReadOnly Property Running As Boolean
-        Get
-            Return _Watch.IsRunning
-        End Get
-    End Property
-
     Public ReadOnly Property AtEnd As Boolean
         Get
             Return Position >= Duration

@@ -81,10 +81,6 @@ Public Module UI
         Return t.GetField(strName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(obj)
     End Function
 
-    Public Sub SetPrivate(ByVal obj As Object, ByVal strName As String, ByVal value As Object)
-        obj.GetType().GetProperty(strName, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(obj, value)
-    End Sub
-
     ''' <summary>
     ''' What My.Application.CommandLineArgs gives the program.
     ''' </summary>
