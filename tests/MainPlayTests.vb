@@ -35,7 +35,10 @@ Public Class MainPlayTests
     <Fact>
     Public Sub PlayingShowsTheCurrentRecord()
         frm = OpenTrip(Folder)
-        Pump(2600)
+        ' The position is put inside second 2 as the track bar does, and one tick shows it at once:
+        ' how far the clip got while the folder loaded depends on the machine.
+        Player(frm).SetCurrentPosition(2)
+        CallPrivate(frm, "PlayTimer_Tick", frm.PlayTimer, EventArgs.Empty)
         Assert.Equal("2024-01-01 10:00:02", frm.lblDateTime.Text)
         Assert.Equal("50", frm.lblSpeed.Text)
         Assert.Equal(Drawing.Color.Red, frm.lblSpeed.ForeColor)
