@@ -56,6 +56,10 @@ Public Class ASFMoviePlayManager
             objPanel.Visible = value
 
             If Enabled = False AndAlso Grp IsNot Nothing Then
+                ' Fast forward or rewind ends too, so the next clip does not start at that rate.
+                If timer.Enabled = True Then
+                    PlayTimerStop()
+                End If
                 Grp.Stop()
                 Dim wkVideoWindow As IVideoWindow = CType(Grp, IVideoWindow)
                 wkVideoWindow.Visible = 0
@@ -71,6 +75,8 @@ Public Class ASFMoviePlayManager
     ''' one, the graph already loaded is resumed.
     ''' </summary>
     Public Overrides Sub Play(Optional ByVal wkDriveLog As LogLoader.DriveLog = Nothing, Optional ByVal StartPosition As Date = Nothing)
+        ' Without a log there is nothing to resume until a graph has been loaded.
+        If wkDriveLog Is Nothing AndAlso Grp Is Nothing Then Return
         If wkDriveLog IsNot Nothing Then
             If Grp IsNot Nothing Then
                 ' The fast-forward or rewind timer is stopped first so a tick cannot seek on the
@@ -129,10 +135,12 @@ Public Class ASFMoviePlayManager
         End If
 
         ' The watcher thread ends on its own once the graph is no longer playing (see
-        ' PlayStateCheck). So every run, a resume included, starts a new watcher.
+        ' PlayStateCheck), but only at the end of its 2 s wait. So every run, a resume included,
+        ' stops the old watcher and starts a new one.
         Grp.Run()
 
 
+        PlayStateCheckStop(PlayStateCheckHandle)
         PlayStateCheckHandle = PlayStateCheckStart(Grp)
 
     End Sub

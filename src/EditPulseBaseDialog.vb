@@ -82,9 +82,9 @@ Public Class EditPulseBaseDialog
             txtSpeedPulsBase.Focus()
             Exit Sub
         End If
-        ' The text is compared as a number, so "0" or "000" is refused; with digits only and
-        ' MaxLength 3, the accepted range is 1 to 999.
-        If txtSpeedPulsBase.Text <= 0 Then
+        ' The text is compared as a number, so "0" or "000" is refused, and so is pasted text that
+        ' is no number; with MaxLength 3, the accepted range is 1 to 999.
+        If Not IsNumeric(txtSpeedPulsBase.Text) OrElse txtSpeedPulsBase.Text <= 0 Then
             MessageBox.Show("パルス数をセットしてください。", "パルスの設定", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtSpeedPulsBase.Focus()
             Exit Sub

@@ -161,8 +161,11 @@ Public Class MOVMoviePlayManager
                     End If
                 Else
                     ' If this clip's audio finished converting after playback started, sound joins
-                    ' here at the movie's current position.
+                    ' here on this clip's wav, at the movie's current position.
                     If GetCurrentDriveLog.SoundLoadState = LogLoader.DriveLog.emSoundLoadState.Loaded Then
+                        For i As Integer = 0 To SoundPlayer.currentPlaylist.count - 1
+                            If GetCurrentDriveLog.SoundTempFilePath = SoundPlayer.currentPlaylist.Item(i).sourceURL Then SoundPlayer.Ctlcontrols.currentItem = SoundPlayer.currentPlaylist.Item(i)
+                        Next
                         SoundPlayer.Ctlcontrols.currentPosition = MoviePlayer.Ctlcontrols.currentPosition
                         SoundPlayer.Ctlcontrols.play()
                         IsSoundLoaded = True
@@ -185,9 +188,14 @@ Public Class MOVMoviePlayManager
 
     Public Overrides Sub MoveNext()
         ' Both players step together. This relies on the sound playlist listing the same clips in
-        ' the same order.
+        ' the same order, as far as their sound is queued: until this clip's is, the sound pauses
+        ' and PlayState joins it later.
         MoviePlayer.Ctlcontrols.next()
         SoundPlayer.Ctlcontrols.next()
+        If GetCurrentDriveLog.SoundLoadState <> LogLoader.DriveLog.emSoundLoadState.Loaded Then
+            IsSoundLoaded = False
+            SoundPlayer.Ctlcontrols.pause()
+        End If
         'スピードを1倍に戻す
         MoviePlayer.settings.rate = 1
         SoundPlayer.settings.rate = 1
@@ -199,6 +207,11 @@ Public Class MOVMoviePlayManager
         If GetCurrentPosition() < 3 Then     '3秒未満なら前の項目へ
             MoviePlayer.Ctlcontrols.previous()
             SoundPlayer.Ctlcontrols.previous()
+            ' As in MoveNext, a clip whose sound is not queued yet pauses the sound.
+            If GetCurrentDriveLog.SoundLoadState <> LogLoader.DriveLog.emSoundLoadState.Loaded Then
+                IsSoundLoaded = False
+                SoundPlayer.Ctlcontrols.pause()
+            End If
         Else                                 '3秒以上なら先頭から再生
             MoviePlayer.Ctlcontrols.currentPosition = 0
             SoundPlayer.Ctlcontrols.currentPosition = 0

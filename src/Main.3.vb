@@ -122,13 +122,13 @@ Partial Public Class Main
                         GSensorRecFlag = False
                         ' A segment joins a record to the next one, so both must exist, hence the
                         ' +1. Speed is drawn when the parent uses pulse speed, otherwise only
-                        ' where the record has GPS status. G-sensor data is drawn whenever both
+                        ' where both records have GPS status. G-sensor data is drawn whenever both
                         ' records exist.
                         If (CurrentSecond + Offset >= 0) And (CurrentSecond + Offset + 1) < CurrentDriveLog.DriveLogRecords.Length Then
                             '再生している秒数の前後15秒の範囲で、Driveにデータが存在する場合
                             If CurrentDriveLog.Parent IsNot Nothing AndAlso CurrentDriveLog.Parent.IsPulseSpeedUse = True Then
                                 RecFlag = True
-                            ElseIf CurrentDriveLog.DriveLogRecords(CurrentSecond + Offset).GPSStatus And CurrentDriveLog.DriveLogRecords(CurrentSecond + Offset).GPSStatus Then
+                            ElseIf CurrentDriveLog.DriveLogRecords(CurrentSecond + Offset).GPSStatus And CurrentDriveLog.DriveLogRecords(CurrentSecond + Offset + 1).GPSStatus Then
                                 RecFlag = True
                             End If
                             GSensorRecFlag = True
@@ -352,10 +352,12 @@ Partial Public Class Main
 
     ''' <summary>
     ''' The MouseUp handler is added only when the drag paused playback, so release resumes only
-    ''' then. The handler removes itself, so it is never attached twice.
+    ''' then. The handler removes itself, so it is never attached twice. The timer stops with the
+    ''' pause, as in PlayPause, and starts again on release.
     ''' </summary>
     Private Sub trkBarPlayProgress_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trkBarPlayProgress.MouseDown
         If objMoviePlayManager IsNot Nothing AndAlso objMoviePlayManager.PlayState = emPlayState.Playing Then
+            PlayTimer.Stop()
             objMoviePlayManager.Pause()
             AddHandler trkBarPlayProgress.MouseUp, AddressOf trkBarPlayProgress_MouseUp
         End If
@@ -363,6 +365,7 @@ Partial Public Class Main
 
     Private Sub trkBarPlayProgress_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         objMoviePlayManager.Play(Nothing, DateTime.MinValue)
+        PlayTimer.Start()
         RemoveHandler trkBarPlayProgress.MouseUp, AddressOf trkBarPlayProgress_MouseUp
     End Sub
 

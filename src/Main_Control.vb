@@ -68,6 +68,7 @@ Partial Public Class Main
                 End If
 
                 Me.lblDirPath.Text = oRegKey.GetValue("DataSavePath")
+                oRegKey.Close()
                 If Not Directory.Exists(Me.lblDirPath.Text) Then
                     MessageBox.Show("初期情報取得に失敗しました。" & vbCrLf & "運行管理システムを起動し、初期設定を完了後起動してください。", My.Application.Info.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Me.Close()

@@ -19,7 +19,7 @@ Public Class OptionDialog
             MessageBox.Show("パルス数をセットしてください。", "パルスの設定", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cmbDefaultSpeedPulseBase.Focus()
             Return
-        ElseIf CDbl(cmbDefaultSpeedPulseBase.Text) <= 0 Then
+        ElseIf Not IsNumeric(cmbDefaultSpeedPulseBase.Text) OrElse CDbl(cmbDefaultSpeedPulseBase.Text) <= 0 Then
             MessageBox.Show("パルス数をセットしてください。", "パルスの設定", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cmbDefaultSpeedPulseBase.Focus()
             Return

@@ -26,13 +26,15 @@ Public Class LogLoaderTests
     End Function
 
     ' Job 17: the calls a calling program makes: load a trip by number, detect, save and read back
-    ' its info and events; a saved level stays fixed when the thresholds change.
+    ' its info (a later save replaces an earlier one) and events; a saved level stays fixed when
+    ' the thresholds change.
     <Fact>
     Public Sub LibraryCallsRoundTrip()
         Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, {30, 30, 50, 50, 50, 50, 20}, strExtra:="40", strSubDir:="3")
         Dim strTrip As String = Path.Combine(Folder.Path, "3")
         Assert.True(Drive.IsCorrectLogFolder(strTrip))
         Dim wkDrive As Drive = Drive.LoadDriveLog(Folder.Path, {3})(0)
+        wkDrive.SaveInfo(strTrip)
         wkDrive.DriverID = "12"
         wkDrive.SpeedPulseBase = 8
         wkDrive.IsBrakeTurnOver = True
@@ -69,11 +71,13 @@ Public Class LogLoaderTests
     End Sub
 
     ' A folder is a log folder when a log has its movie; a deleted-marked log counts only when
-    ' asked for.
+    ' asked for. A log without its movie has no records and so no times.
     <Fact>
     Public Sub LogFolderNeedsLogAndMovie()
         File.WriteAllText(Path.Combine(Folder.Path, "20240101_.txt"), LogFolder.Line(#1/1/2024#, 30))
         Assert.False(Drive.IsCorrectLogFolder(Folder.Path, True))
+        Dim wkLog As New DriveLog(Path.Combine(Folder.Path, "20240101_.txt"))
+        Assert.Equal({Date.MinValue, Date.MaxValue}, {wkLog.LogStartTime, wkLog.LogEndTime})
         File.WriteAllText(Path.Combine(Folder.Path, "20240101.mov"), "x")
         Assert.True(Drive.IsCorrectLogFolder(Folder.Path, True))
         Assert.False(Drive.IsCorrectLogFolder(Folder.Path))
@@ -98,7 +102,8 @@ Public Class LogLoaderTests
         Assert.Equal(-1.0, ir2000(0).GPSStatus)
     End Sub
 
-    ' The trip's settings shape what its records report: inverted brake and winkers, pulse speed.
+    ' The trip's settings shape what its records report: inverted brake and winkers, pulse speed
+    ' and the distance at it.
     <Fact>
     Public Sub DriveSettingsShapeRecordValues()
         Dim wkRecord As DriveLogRecord = Records(".asf", LogFolder.Line(#1/1/2024#, 30, strSignals:="L _ S", strExtra:="10"))(0)
@@ -112,6 +117,7 @@ Public Class LogLoaderTests
         Assert.Equal(30.0, wkRecord.Speed)
         wkDrive.IsPulseSpeedUse = True
         Assert.Equal(28.2575, Math.Round(wkRecord.Speed, 4))
+        Assert.Equal(Math.Round(28.2575 / 3600, 6), Math.Round(wkRecord.Distance, 6))
     End Sub
 
     ' Speed gaps: one event at the start of each run of gaps, only between records with GPS.
@@ -138,13 +144,14 @@ Public Class LogLoaderTests
         Assert.Equal({"03", "30", "60", "3"}, {wkEvent.DriveLogRecord.DriveTime.ToString("ss"), CStr(wkEvent.WarnValue), CStr(wkEvent.MaxSpeed), CStr(wkEvent.OverCount)})
     End Sub
 
-    ' RiskLevel from the thresholds, RiskWeight between them, Score from the level's points.
+    ' RiskLevel from the thresholds, RiskWeight between the level's threshold and the next (slowing
+    ' down on the brake table) or over the top one, Score from the level's points.
     <Theory>
     <InlineData(DriveEvent.emEventType.SpeedGap, 0, 16, 1, 0, 1)>
-    <InlineData(DriveEvent.emEventType.SpeedGap, 1, 22, 2, 2.4, 2)>
-    <InlineData(DriveEvent.emEventType.SpeedGap, 2, -25, 3, 3, 3)>
-    <InlineData(DriveEvent.emEventType.GSensor, 2, -0.8, 2, 2.33333, 2)>
-    <InlineData(DriveEvent.emEventType.SpeedOver, 0, 120, 3, 3.4, 3)>
+    <InlineData(DriveEvent.emEventType.SpeedGap, 1, 22, 2, 1.4, 2)>
+    <InlineData(DriveEvent.emEventType.SpeedGap, 2, -25, 3, 2.25, 3)>
+    <InlineData(DriveEvent.emEventType.GSensor, 2, -0.8, 2, 1.33333, 2)>
+    <InlineData(DriveEvent.emEventType.SpeedOver, 0, 120, 3, 2.2, 3)>
     Public Sub RiskLevelWeightAndScore(ByVal enmType As DriveEvent.emEventType, ByVal intDirection As Integer, ByVal dblValue As Double, ByVal intLevel As Integer, ByVal dblWeight As Double, ByVal dblScore As Double)
         Dim wkEvent As New DriveEvent With {.DriveEventType = enmType, .Direction = intDirection, .WarnValue = dblValue}
         Assert.Equal(intLevel, wkEvent.RiskLevel)

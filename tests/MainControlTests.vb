@@ -2,17 +2,20 @@ Public Class MainControlTests
     Inherits MainTestBase
 
     ' Job 4: play/pause, fast forward, rewind, next and previous clip and the track bar, for both
-    ' players.
+    ' players. A quick resume replaces the IR1000 clip watcher; holding the track bar keeps
+    ' playback paused until release.
     <Theory>
     <InlineData(".asf")>
     <InlineData(".mov")>
     Public Sub PlayControlsDriveThePlayer(ByVal strExt As String)
         frm = OpenTrip(Folder, strExt)
+        Dim objWatcher As Threading.Thread = If(strExt = ".asf", GetPrivate(Player(frm), "PlayStateCheckHandle"), Nothing)
         frm.btnStart.PerformClick()
         Assert.Equal(emPlayState.Paused, Player(frm).PlayState)
         Assert.Equal(0, frm.btnStart.ImageIndex)
         frm.btnStart.PerformClick()
         Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
+        If objWatcher IsNot Nothing Then Assert.True(objWatcher.Join(5000))
         frm.btnPlayFast.PerformClick()
         Assert.Equal(5.0, Player(frm).GetPlayRate())
         frm.btnPlayFast.PerformClick()
@@ -27,6 +30,13 @@ Public Class MainControlTests
         frm.trkBarPlayProgress.Value = 4
         CallPrivate(frm, "trkBarPlayProgress_Scroll", frm.trkBarPlayProgress, EventArgs.Empty)
         Assert.Equal(4, Player(frm).GetCurrentPosition())
+        Dim wkMouse As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+        CallPrivate(frm, "trkBarPlayProgress_MouseDown", frm.trkBarPlayProgress, wkMouse)
+        Assert.False(frm.PlayTimer.Enabled)
+        Assert.Equal(emPlayState.Paused, Player(frm).PlayState)
+        CallPrivate(frm, "trkBarPlayProgress_MouseUp", frm.trkBarPlayProgress, wkMouse)
+        Assert.True(frm.PlayTimer.Enabled)
+        Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
     End Sub
 
     ' Job 5: a file row plays its clip; an event row plays from the event time (.mov: less

@@ -9,7 +9,8 @@ Public Class MainDialogTests
         End Get
     End Property
 
-    ' Job 6: the speed source menu and the pulse base dialog (presets, own value, empty refused).
+    ' Job 6: the speed source menu and the pulse base dialog (presets, own value, empty, 0 or
+    ' pasted text refused).
     <Fact>
     Public Sub SpeedSourceAndPulseBase()
         frm = OpenTrip(Folder)
@@ -25,10 +26,12 @@ Public Class MainDialogTests
                                                       d.OK_Button.PerformClick()
                                                       d.txtSpeedPulsBase.Text = "0"
                                                       d.OK_Button.PerformClick()
+                                                      d.txtSpeedPulsBase.Text = "x"
+                                                      d.OK_Button.PerformClick()
                                                       d.txtSpeedPulsBase.Text = "7"
                                                       d.OK_Button.PerformClick()
                                                   End Sub)
-        Assert.Equal(2, Messages.Count)
+        Assert.Equal(3, Messages.Count)
         Assert.Equal(7, Drives(0).SpeedPulseBase)
         Assert.Equal("7", frm.lblSpeedPulsBase.Text)
         Run(Sub() frm.EditPlusCycle.PerformClick(), Sub(dlg)
@@ -39,8 +42,8 @@ Public Class MainDialogTests
         Assert.Equal(32, Drives(0).SpeedPulseBase)
     End Sub
 
-    ' Job 7: the options are saved to the settings; an empty or 0 pulse base is refused; the
-    ' folder button chooses the data folder.
+    ' Job 7: the options are saved to the settings; an empty, 0 or pasted text pulse base is
+    ' refused; the folder button chooses the data folder.
     <Fact>
     Public Sub OptionsAreSaved()
         frm = StartMain()
@@ -50,6 +53,8 @@ Public Class MainDialogTests
                                                            d.OK_Button.PerformClick()
                                                            d.cmbDefaultSpeedPulseBase.Text = "0"
                                                            d.OK_Button.PerformClick()
+                                                           d.cmbDefaultSpeedPulseBase.Text = "x"
+                                                           d.OK_Button.PerformClick()
                                                            d.cmbDefaultSpeedPulseBase.Text = "8"
                                                            d.cmbSpeedType.SelectedIndex = 1
                                                            d.numAlertBackwardSecond.Value = 3
@@ -57,7 +62,7 @@ Public Class MainDialogTests
                                                            PickFolder(d, Folder.Path)
                                                            d.OK_Button.PerformClick()
                                                        End Sub)
-        Assert.Equal(2, Messages.Count)
+        Assert.Equal(3, Messages.Count)
         Assert.Equal(8, Settings.DefaultSpeedPulseBase)
         Assert.Equal(2, Settings.SpeedType)
         Assert.Equal(3, Settings.AlertBackwardSecond)

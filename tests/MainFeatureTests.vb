@@ -145,7 +145,8 @@ Public Class MainFeatureTests
     End Sub
 
     ' Job 15: with ffmpeg.exe beside the program, each IR2000 movie's sound is extracted and queued
-    ' for the sound player.
+    ' for the sound player. A clip whose sound is not queued yet plays silent, and its own sound
+    ' joins once it is.
     <Fact>
     Public Sub SoundIsExtractedForEachMovie()
         ' The program looks beside its entry assembly, which is the test runner here.
@@ -161,6 +162,18 @@ Public Class MainFeatureTests
         Assert.All(objLogs, Sub(l) Assert.True(New FileInfo(l.SoundTempFilePath).Length > 0))
         Dim objSoundPlayer As AxWMPLib.AxWindowsMediaPlayer = GetPrivate(Player(frm), "SoundPlayer")
         Assert.Equal(2, objSoundPlayer.currentPlaylist.count)
+
+        ' As if the second clip's sound were still being extracted.
+        objSoundPlayer.currentPlaylist.clear()
+        objSoundPlayer.currentPlaylist.appendItem(objSoundPlayer.newMedia(objLogs(0).SoundTempFilePath))
+        objLogs(1).SoundLoadState = DriveLog.emSoundLoadState.Loading
+        frm.btnNextPlay.PerformClick()
+        Assert.NotEqual(WMPLib.WMPPlayState.wmppsPlaying, objSoundPlayer.playState)
+        objSoundPlayer.currentPlaylist.appendItem(objSoundPlayer.newMedia(objLogs(1).SoundTempFilePath))
+        objLogs(1).SoundLoadState = DriveLog.emSoundLoadState.Loaded
+        Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
+        Assert.Equal(objLogs(1).SoundTempFilePath, objSoundPlayer.Ctlcontrols.currentItem.sourceURL)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, objSoundPlayer.playState)
     End Sub
 
     ' Job 16: closing from the menu stops playback.

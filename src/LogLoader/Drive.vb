@@ -81,10 +81,10 @@ Public Class Drive
     End Property
 
     ''' <summary>
-    ''' Appends DriverID, SpeedPulseBase and the three flags, in this order, to drive.txt in the
-    ''' given folder. ReadInfo reads them back by position, so the order must match. Booleans are
-    ''' written as True or False, which CBool accepts. A missing folder does nothing, and write
-    ''' errors are swallowed.
+    ''' Writes DriverID, SpeedPulseBase and the three flags, in this order, to drive.txt in the
+    ''' given folder, replacing an earlier save. ReadInfo reads them back by position, so the
+    ''' order must match. Booleans are written as True or False, which CBool accepts. A missing
+    ''' folder does nothing, and write errors are swallowed.
     ''' </summary>
     Public Sub SaveInfo(ByVal strSavePath As String)
         If Not Directory.Exists(strSavePath) Then
@@ -104,7 +104,7 @@ Public Class Drive
         strData &= IsWinkerTurnOver
 
         Try
-            Dim oSw As New StreamWriter(strSavePath, True)
+            Dim oSw As New StreamWriter(strSavePath, False)
             oSw.Write(strData)
             oSw.Close()
         Catch ex As Exception
@@ -218,13 +218,14 @@ Public Class Drive
     End Function
     ''' <summary>
     ''' Loads one trip per numbered subfolder and includes files marked deleted. All files in a
-    ''' folder form one trip with no time check. IDs with no files are dropped, and CarID and
-    ''' DriverID are not set.
+    ''' folder form one trip with no time check. IDs with no folder or no files are dropped, and
+    ''' CarID and DriverID are not set.
     ''' </summary>
     Public Shared Function LoadDriveLog(ByVal strDiriveLogPath As String, ByVal DriveLogIds() As Integer) As Drive()
 
         Dim lstDrives As New List(Of Drive)
         For Each Id As Integer In DriveLogIds
+            If Not Directory.Exists(strDiriveLogPath & "\" & Id) Then Continue For
 
             Dim wkDrive As New Drive
             Dim tmpDriveLogs As New List(Of DriveLog)
@@ -262,8 +263,8 @@ Public Class Drive
         For Each LogFile As String In lstCorrectFiles
             ' A plain log and a deleted-marked log map to the same video name: "123456.txt" and
             ' "123456_.txt" both give "123456".
-            strSourceName = Path.GetFileName(LogFile).Replace("_" & Path.GetExtension(LogFile), "")
-            strSourceName = strSourceName.Replace(Path.GetExtension(LogFile), "")
+            strSourceName = Path.GetFileNameWithoutExtension(LogFile)
+            If strSourceName.EndsWith("_") Then strSourceName = strSourceName.Remove(strSourceName.Length - 1)
 
             strMovieName = Path.GetDirectoryName(LogFile) & "\" & strSourceName & ".asf"
             If File.Exists(strMovieName) Then

@@ -127,7 +127,8 @@ Public Class DriveEvent
     Public ReadOnly Property RiskWeight() As Double
         Get
             ' The integer part is RiskLevel - 1, and the fraction is how far the value lies
-            ' between two thresholds of its table. Level 1 gives 0.
+            ' between the level's threshold and the next one of its table; at the top level, how
+            ' far it lies over that threshold, as a share of it. Level 1 gives 0.
             Dim wkRiskWeight As Double = RiskLevel - 1
 
             If wkRiskWeight < 1 Then
@@ -136,12 +137,14 @@ Public Class DriveEvent
             End If
 
             If DriveEventType = emEventType.SpeedGap Then
-                ' Computed levels 2 and 3 always take this branch. The other branch is reached
-                ' only by a level above 3 loaded from event.csv.
-                If wkRiskWeight < 3 Then
-                    Return (Math.Abs(WarnValue) - EventParam.AccelSpeedGaps(wkRiskWeight - 1)) / (EventParam.AccelSpeedGaps(wkRiskWeight) - EventParam.AccelSpeedGaps(wkRiskWeight - 1)) + wkRiskWeight
+                ' As in RiskLevel, slowing down is judged on the brake table.
+                Dim SubsSpeedGaps() As Integer = EventParam.AccelSpeedGaps
+                If Direction = 2 Then SubsSpeedGaps = EventParam.BrakeSpeedGaps
+                ' Level 2 takes this branch and level 3 the other.
+                If wkRiskWeight < 2 Then
+                    Return (Math.Abs(WarnValue) - SubsSpeedGaps(wkRiskWeight)) / (SubsSpeedGaps(wkRiskWeight + 1) - SubsSpeedGaps(wkRiskWeight)) + wkRiskWeight
                 Else
-                    Return (Math.Abs(WarnValue) - EventParam.AccelSpeedGaps(wkRiskWeight - 1)) / EventParam.AccelSpeedGaps(wkRiskWeight) + wkRiskWeight
+                    Return (Math.Abs(WarnValue) - SubsSpeedGaps(wkRiskWeight)) / SubsSpeedGaps(wkRiskWeight) + wkRiskWeight
 
                 End If
             ElseIf DriveEventType = emEventType.GSensor Then
@@ -153,16 +156,16 @@ Public Class DriveEvent
                 Else
                     SubsGSensorGaps = EventParam.GSensorZGaps
                 End If
-                If wkRiskWeight < 3 Then
-                    Return (Math.Abs(WarnValue) - SubsGSensorGaps(wkRiskWeight - 1)) / (SubsGSensorGaps(wkRiskWeight) - SubsGSensorGaps(wkRiskWeight - 1)) + wkRiskWeight
+                If wkRiskWeight < 2 Then
+                    Return (Math.Abs(WarnValue) - SubsGSensorGaps(wkRiskWeight)) / (SubsGSensorGaps(wkRiskWeight + 1) - SubsGSensorGaps(wkRiskWeight)) + wkRiskWeight
                 Else
-                    Return (Math.Abs(WarnValue) - SubsGSensorGaps(wkRiskWeight - 1)) / SubsGSensorGaps(wkRiskWeight) + wkRiskWeight
+                    Return (Math.Abs(WarnValue) - SubsGSensorGaps(wkRiskWeight)) / SubsGSensorGaps(wkRiskWeight) + wkRiskWeight
                 End If
             ElseIf DriveEventType = emEventType.SpeedOver Then
-                If wkRiskWeight < 3 Then
-                    Return (WarnValue - EventParam.SpeedOrverLevels(wkRiskWeight - 1)) / (EventParam.SpeedOrverLevels(wkRiskWeight) - EventParam.SpeedOrverLevels(wkRiskWeight - 1)) + wkRiskWeight
+                If wkRiskWeight < 2 Then
+                    Return (WarnValue - EventParam.SpeedOrverLevels(wkRiskWeight)) / (EventParam.SpeedOrverLevels(wkRiskWeight + 1) - EventParam.SpeedOrverLevels(wkRiskWeight)) + wkRiskWeight
                 Else
-                    Return (WarnValue - EventParam.SpeedOrverLevels(wkRiskWeight - 1)) / EventParam.SpeedOrverLevels(wkRiskWeight - 1) + wkRiskWeight
+                    Return (WarnValue - EventParam.SpeedOrverLevels(wkRiskWeight)) / EventParam.SpeedOrverLevels(wkRiskWeight) + wkRiskWeight
                 End If
             Else
                 Return 0

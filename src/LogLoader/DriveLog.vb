@@ -38,10 +38,10 @@ Namespace LogLoader
                 _DriveLogFilePath = strDriveLogFileName
 
                 ' Example: "abc_.log" has the extension ".log", so the base name becomes "abc".
-                ' Replace removes every occurrence in the name, not only a trailing one.
-                Dim strDriveMovieFileBaseName As String = objDriveLogFileName.Name.Replace("_" & objDriveLogFileName.Extension, "")
-                ' Handles names with no underscore before the extension, such as "abc.log".
-                strDriveMovieFileBaseName = strDriveMovieFileBaseName.Replace(objDriveLogFileName.Extension, "")
+                ' Only the trailing extension and underscore are removed.
+                Dim strDriveMovieFileBaseName As String = Path.GetFileNameWithoutExtension(objDriveLogFileName.Name)
+                ' Names with no underscore before the extension, such as "abc.log", keep their base.
+                If strDriveMovieFileBaseName.EndsWith("_") Then strDriveMovieFileBaseName = strDriveMovieFileBaseName.Remove(strDriveMovieFileBaseName.Length - 1)
                 _DriveMovieFilePath = objDriveLogFileName.DirectoryName & "\" & strDriveMovieFileBaseName & ".asf"
 
                 ' .asf is checked first, so when both movies exist the drive is treated as IR1000.
@@ -122,12 +122,12 @@ Namespace LogLoader
         End Property
 
         ''' <summary>
-        ''' Relies on the log lines being in time order. An empty log gives MinValue here and
-        ''' MaxValue for LogEndTime.
+        ''' Relies on the log lines being in time order. An empty log, or one whose records were
+        ''' never read, gives MinValue here and MaxValue for LogEndTime.
         ''' </summary>
         ReadOnly Property LogStartTime() As Date
             Get
-                If _DriveLogRecords.Length > 0 Then
+                If _DriveLogRecords IsNot Nothing AndAlso _DriveLogRecords.Length > 0 Then
                     Return _DriveLogRecords(0).DriveTime
                 Else
                     Return Date.MinValue
@@ -137,7 +137,7 @@ Namespace LogLoader
 
         ReadOnly Property LogEndTime() As Date
             Get
-                If _DriveLogRecords.Length > 0 Then
+                If _DriveLogRecords IsNot Nothing AndAlso _DriveLogRecords.Length > 0 Then
                     Return _DriveLogRecords(_DriveLogRecords.Length - 1).DriveTime
                 Else
                     Return Date.MaxValue

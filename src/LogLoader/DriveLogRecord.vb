@@ -38,7 +38,7 @@ Namespace LogLoader
             If arrLogParts.Length > 9 Then
                 _DriveTime = CDate((arrLogParts(0) & " " & arrLogParts(1)))
                 ' GPS信号の状態
-                If (arrLogParts(2) <> "N0000.0000" And arrLogParts(2) <> "E00000.0000") Then
+                If (arrLogParts(2) <> "N0000.0000" And arrLogParts(3) <> "E00000.0000") Then
                     _GPSStatus = True
                     ' 座標取得
                     _LatGps = CDbl(arrLogParts(2).Substring(1))
@@ -274,7 +274,8 @@ Namespace LogLoader
                 If Not (Parent Is Nothing) Then
                     If Not (Parent.parent Is Nothing) Then
                         If CType(Parent.parent, Drive).IsPulseSpeedUse Then
-                            Return _Pulse * 637 / CType(Parent.parent, Drive).IsPulseSpeedUse / 1000
+                            ' Kilometres covered in one second at the pulse speed.
+                            Return PulseSpeed / 3600
                         End If
                     End If
                 End If

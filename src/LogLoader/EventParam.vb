@@ -33,6 +33,7 @@ Namespace LogLoader
                 ' stays as declared.
                 If regKey.GetValue("AccelSpeedGapS") Is Nothing Then
                     '値が存在しない場合
+                    regKey.Close()
                     Return
                 End If
 
@@ -78,6 +79,7 @@ Namespace LogLoader
                 ScoreSettings(0) = CInt(regKey.GetValue("ScoreSettingS"))
                 ScoreSettings(1) = CInt(regKey.GetValue("ScoreSettingM"))
                 ScoreSettings(2) = CInt(regKey.GetValue("ScoreSettingL"))
+                regKey.Close()
             Catch ex As Exception
                 'エラーは無視
             End Try
@@ -169,6 +171,7 @@ Namespace LogLoader
                 regKey.SetValue("ScoreSettingS", ScoreSettings(0), Microsoft.Win32.RegistryValueKind.[DWord])
                 regKey.SetValue("ScoreSettingM", ScoreSettings(1), Microsoft.Win32.RegistryValueKind.[DWord])
                 regKey.SetValue("ScoreSettingL", ScoreSettings(2), Microsoft.Win32.RegistryValueKind.[DWord])
+                regKey.Close()
             Catch ex As Exception
                 MessageBox.Show("レジストリの書き込みに失敗しました。", "レジストリの読み込み", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

@@ -24,7 +24,7 @@ Public Module Program
         For Each wkDrive As Drive In Drive.LoadDriveLog(strDataSavePath, wkIds)
             Dim strTripPath As String = IO.Path.Combine(strDataSavePath, CStr(wkDrive.Id))
             wkDrive.DriveEvents = DriveEvent.CreateDriveEvents(wkDrive)
-            ' SaveInfo and Save append, so files from an earlier run go first.
+            ' Save appends to event.csv, so the files from an earlier run go first.
             IO.File.Delete(IO.Path.Combine(strTripPath, "drive.txt"))
             IO.File.Delete(IO.Path.Combine(strTripPath, "event.csv"))
             wkDrive.SaveInfo(strTripPath)
