@@ -36,7 +36,7 @@ Partial Public Class Main
             '最後に開いたパスの読み込み
             Me.cmbOpenFileName.Items.Clear()
             ' Only history slots 1 to 5 that still pass the log folder check are offered.
-            For i = 1 To 5
+            For i = 1 To historyCount
                 If My.Settings.Item("DirectoryHistory" & i) <> Nothing Then
                     If ValneLin.LogLoader.Drive.IsCorrectLogFolder(My.Settings.Item("DirectoryHistory" & i), True) Then
                         Me.cmbOpenFileName.Items.Add(My.Settings.Item("DirectoryHistory" & i))
@@ -152,7 +152,7 @@ Partial Public Class Main
         ' changes.
         For i = 3 To 0 Step -1
             If MovieNumbers(i).Visible Then
-                SetWindowPos(MovieNumbers(i).Handle, -1, 0, 0, 0, 0, MaxMapSize)
+                SetWindowPos(MovieNumbers(i).Handle, New IntPtr(HWND_TOPMOST), 0, 0, 0, 0, SWP_NOSIZE Or SWP_NOMOVE Or SWP_NOACTIVATE)
             End If
         Next
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class Main
         My.Application.DoEvents()
         For i = 0 To 3
             If MovieNumbers(i).Visible Then
-                SetWindowPos(MovieNumbers(i).Handle, -2, 0, 0, 0, 0, MaxMapSize)
+                SetWindowPos(MovieNumbers(i).Handle, New IntPtr(HWND_NOTOPMOST), 0, 0, 0, 0, SWP_NOSIZE Or SWP_NOMOVE Or SWP_NOACTIVATE)
             End If
         Next
     End Sub
@@ -362,12 +362,12 @@ Partial Public Class Main
                     ' slot 3, slots 3 and 2 take the values of 2 and 1, and slot 1 gets the path,
                     ' giving [path, old1, old2, old4, old5]. If the path is new, every slot shifts
                     ' down one and the old slot 5 is dropped.
-                    For i = 5 To 1 Step -1
+                    For i = historyCount To 1 Step -1
                         If strDirectoryPath = My.Settings.Item("DirectoryHistory" & i) Then Tempflag = True
                         If Tempflag And i > 1 Then My.Settings.Item("DirectoryHistory" & i) = My.Settings.Item("DirectoryHistory" & i - 1)
                     Next
                     If Not Tempflag Then
-                        For i = 5 To 2 Step -1
+                        For i = historyCount To 2 Step -1
                             My.Settings.Item("DirectoryHistory" & i) = My.Settings.Item("DirectoryHistory" & i - 1)
                         Next
                     End If
@@ -437,7 +437,7 @@ Partial Public Class Main
             For i = 0 To 3
                 MovieNumbers(i).Number = i + 1
                 MovieNumbers(i).Visible = True
-                SetWindowPos(MovieNumbers(i).Handle, -1, 0, 0, 0, 0, MaxMapSize)
+                SetWindowPos(MovieNumbers(i).Handle, New IntPtr(HWND_TOPMOST), 0, 0, 0, 0, SWP_NOSIZE Or SWP_NOMOVE Or SWP_NOACTIVATE)
                 Main_Move(Me, New EventArgs)
             Next
         Else
