@@ -202,7 +202,7 @@ Partial Class EditPulseBaseDialog
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "EditPlusBaseDialog"
+        Me.Name = "EditPulseBaseDialog"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "パルス周期の変更"

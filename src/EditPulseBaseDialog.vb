@@ -94,7 +94,7 @@ Public Class EditPulseBaseDialog
         Me.Close()
     End Sub
 
-    Private Sub EditPlusCycleDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EditPulseBaseDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If SpeedPulsBase = 2 Then
             Puls_2.Checked = True
         ElseIf SpeedPulsBase = 4 Then

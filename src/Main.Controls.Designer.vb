@@ -75,7 +75,7 @@ Partial Class Main
     Friend WithEvents lblSpeedType As System.Windows.Forms.Label
     Friend WithEvents lblPulse As System.Windows.Forms.Label
     Friend WithEvents label12 As System.Windows.Forms.Label
-    Friend WithEvents EditPlusCycle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditPulseCycle As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnMinusGoogleScale As System.Windows.Forms.Button
     Friend WithEvents lblEvent As System.Windows.Forms.Label
     Friend WithEvents imgLstEvent As System.Windows.Forms.ImageList

@@ -39,7 +39,7 @@ Partial Class Main
         Me.SpeedTypeSettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.PulsSpeed = New System.Windows.Forms.ToolStripMenuItem()
         Me.GPSSpeed = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EditPlusCycle = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditPulseCycle = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
         Me.OpenOptionSettings = New System.Windows.Forms.ToolStripMenuItem()
         Me.EventConfig = New System.Windows.Forms.ToolStripMenuItem()
@@ -232,7 +232,7 @@ Partial Class Main
         '
         Me.FileMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(6, Byte), Integer), CType(CType(76, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.FileMenu.BackgroundImage = CType(resources.GetObject("FileMenu.BackgroundImage"), System.Drawing.Image)
-        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenFolder, Me.ToolStripMenuItem1, Me.SpeedTypeSettings, Me.EditPlusCycle, Me.ToolStripMenuItem3, Me.OpenOptionSettings, Me.EventConfig, Me.showVersionDialog, Me.ToolStripMenuItem2, Me.CloseMenu})
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenFolder, Me.ToolStripMenuItem1, Me.SpeedTypeSettings, Me.EditPulseCycle, Me.ToolStripMenuItem3, Me.OpenOptionSettings, Me.EventConfig, Me.showVersionDialog, Me.ToolStripMenuItem2, Me.CloseMenu})
         Me.FileMenu.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FileMenu.ForeColor = System.Drawing.Color.White
         Me.FileMenu.Name = "FileMenu"
@@ -271,12 +271,12 @@ Partial Class Main
         Me.GPSSpeed.Size = New System.Drawing.Size(136, 22)
         Me.GPSSpeed.Text = "ＧＰＳ速度"
         '
-        'EditPlusCycle
+        'EditPulseCycle
         '
-        Me.EditPlusCycle.Enabled = False
-        Me.EditPlusCycle.Name = "EditPlusCycle"
-        Me.EditPlusCycle.Size = New System.Drawing.Size(196, 22)
-        Me.EditPlusCycle.Text = "パルス周期の変更"
+        Me.EditPulseCycle.Enabled = False
+        Me.EditPulseCycle.Name = "EditPulseCycle"
+        Me.EditPulseCycle.Size = New System.Drawing.Size(196, 22)
+        Me.EditPulseCycle.Text = "パルス周期の変更"
         '
         'ToolStripMenuItem3
         '

@@ -400,7 +400,7 @@ Partial Public Class Main
         SpeedType = 2
     End Sub
 
-    Private Sub EditPlusCycle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSpeedPulsBase.Click, lblPulsTitle.Click, EditPlusCycle.Click
+    Private Sub EditPulseCycle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSpeedPulsBase.Click, lblPulsTitle.Click, EditPulseCycle.Click
         ' The dialog opens only once a positive pulse base is known.
         If SpeedPulseBase > 0 Then
             EditPulseBaseDialog.SpeedPulsBase = SpeedPulseBase

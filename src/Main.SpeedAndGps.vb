@@ -29,7 +29,7 @@ Partial Public Class Main
             ' GPS speed.
             If value >= 0 Then
                 lblSpeedPulsBase.Text = CStr(value)
-                EditPlusCycle.Enabled = True
+                EditPulseCycle.Enabled = True
                 PulsSpeed.Enabled = True
                 ' Drives may still be Nothing before any log is loaded. In that case only the
                 ' field and the controls change.
@@ -43,7 +43,7 @@ Partial Public Class Main
                 If SpeedType = 1 Then
                     SpeedType = 2
                 End If
-                EditPlusCycle.Enabled = False
+                EditPulseCycle.Enabled = False
                 PulsSpeed.Enabled = False
             End If
         End Set

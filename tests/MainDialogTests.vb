@@ -19,7 +19,7 @@ Public Class MainDialogTests
         Assert.Equal("ＧＰＳ速度", frm.lblSpeedType.Text)
         frm.PulsSpeed.PerformClick()
         Assert.True(Drives(0).IsPulseSpeedUse)
-        Run(Sub() frm.EditPlusCycle.PerformClick(), Sub(dlg)
+        Run(Sub() frm.EditPulseCycle.PerformClick(), Sub(dlg)
                                                       Dim d As EditPulseBaseDialog = dlg
                                                       d.Puls_Original.Checked = True
                                                       d.txtSpeedPulsBase.Text = ""
@@ -34,7 +34,7 @@ Public Class MainDialogTests
         Assert.Equal(3, Messages.Count)
         Assert.Equal(7, Drives(0).SpeedPulseBase)
         Assert.Equal("7", frm.lblSpeedPulsBase.Text)
-        Run(Sub() frm.EditPlusCycle.PerformClick(), Sub(dlg)
+        Run(Sub() frm.EditPulseCycle.PerformClick(), Sub(dlg)
                                                       Dim d As EditPulseBaseDialog = dlg
                                                       d.Puls_32.Checked = True
                                                       d.OK_Button.PerformClick()
