@@ -351,7 +351,7 @@ Public Class MOVMoviePlayManager
         Next
     End Sub
 
-    Public Sub AppendSoundFile(ByVal wkDriveLog As LogLoader.DriveLog, Optional ByVal IsMainThead As Boolean = False)
+    Public Sub AppendSoundFile(ByVal wkDriveLog As LogLoader.DriveLog, Optional ByVal IsMainThread As Boolean = False)
         If wkDriveLog.SoundLoadState <> LogLoader.DriveLog.emSoundLoadState.Loaded Then
             wkDriveLog.SoundTempFilePath = Path.GetTempPath() + Path.GetFileNameWithoutExtension(wkDriveLog.DriveMovieFilePath) + ".wav"
             ' Removes a leftover wav so a stale file from an earlier run is never queued.
@@ -371,7 +371,7 @@ Public Class MOVMoviePlayManager
                 ' time.
                 ExportProcess.WaitForExit()
             End Using
-            If IsMainThead = True Then
+            If IsMainThread = True Then
                 SoundPlayer.currentPlaylist.appendItem(SoundPlayer.newMedia(wkDriveLog.SoundTempFilePath))
             Else
                 Try

@@ -180,7 +180,7 @@ Partial Public Class Main
                     lblEvent.ImageIndex = 0
                     lblGSensor.ImageIndex = 0
 
-                    Dim SpeedOverEventFlas As Boolean = False
+                    Dim SpeedOverEventFlag As Boolean = False
 
                     For Each objDriveEvent In CurrentDriveLog.Parent.DriveEvents
                         ' The difference is record time minus event time, so only records after
@@ -198,11 +198,11 @@ Partial Public Class Main
                             ' Inclusive window from the event time to that time plus OverCount
                             ' seconds: OverCount 5 covers six one-second records.
                             If TmpDriveLogRecord.DriveTime >= objDriveEvent.DriveLogRecord.DriveTime And TmpDriveLogRecord.DriveTime <= objDriveEvent.DriveLogRecord.DriveTime + New TimeSpan(0, 0, objDriveEvent.OverCount) Then
-                                SpeedOverEventFlas = True
+                                SpeedOverEventFlag = True
                             End If
                         End If
                     Next
-                    If SpeedOverEventFlas = True Then
+                    If SpeedOverEventFlag = True Then
                         lblSpeed.ForeColor = Color.Red
                     Else
                         lblSpeed.ForeColor = Color.DarkOliveGreen
@@ -210,11 +210,11 @@ Partial Public Class Main
 
                     ' The grid row is matched by file name in column 2 only, while the button
                     ' state below compares the full path.
-                    Dim CurrentMovieFIle As New IO.FileInfo(CurrentDriveLog.DriveMovieFilePath)
+                    Dim CurrentMovieFile As New IO.FileInfo(CurrentDriveLog.DriveMovieFilePath)
 
                     '再生中の動画に該当する一覧の位置へ選択カーソルを移動する
                     For i = 0 To gridFileList.Rows.Count - 1
-                        If gridFileList.Rows(i).Cells(2).Value = CurrentMovieFIle.Name Then
+                        If gridFileList.Rows(i).Cells(2).Value = CurrentMovieFile.Name Then
                             gridFileList.Rows(i).Selected = True
 
                             ' The range is reset from the duration on every tick; LargeChange is a
@@ -227,7 +227,7 @@ Partial Public Class Main
 
                             For Each drv In Drives
                                 For Each drvLog In drv.DriveLogs
-                                    If CurrentMovieFIle.FullName = drvLog.DriveMovieFilePath Then
+                                    If CurrentMovieFile.FullName = drvLog.DriveMovieFilePath Then
                                         ' Only IR2000 logs allow switching movies.
                                         If drvLog.DriveRecorderType = LogLoader.DriveLog.emDriveRecorderType.IR2000 Then
                                             btnMovieChange.Enabled = True

@@ -124,7 +124,7 @@ Partial Public Class Main
         Dim lowGpsSpeed As Integer = 20
         ' Candidate bases must stay in ascending order for the bracketing search below.
         Dim pulsBases() As Integer = {2, 4, 8, 10, 16, 20, 25, 32, 40}
-        Dim w_RateInited As Boolean = False
+        Dim IsPulseFound As Boolean = False
 
         For Each wkDrive As Drive In objDrive
             ' The previous-speed tracking restarts for each drive, so no pair spans two drives.
@@ -155,16 +155,16 @@ Partial Public Class Main
                                     ' estimates, so some adjacent pair brackets it and this loop
                                     ' always returns.
                                     For idxPulse As Integer = 1 To UBound(pulsBases)
-                                        Dim idxPre, idxNext As Double
+                                        Dim PreSpeed, NextSpeed As Double
                                         '前のパルス数
-                                        idxPre = wkDriveLogRec.Pulse / (637 * pulsBases(idxPulse - 1)) * 3600
+                                        PreSpeed = wkDriveLogRec.Pulse / (637 * pulsBases(idxPulse - 1)) * 3600
                                         '現在のパルス数
-                                        idxNext = wkDriveLogRec.Pulse / (637 * pulsBases(idxPulse)) * 3600
+                                        NextSpeed = wkDriveLogRec.Pulse / (637 * pulsBases(idxPulse)) * 3600
                                         '前のパルスの速度が大きくて今のパルスの速度が小さい場合
-                                        If idxPre >= wkDriveLogRec.GPSSpeed And idxNext <= wkDriveLogRec.GPSSpeed Then
+                                        If PreSpeed >= wkDriveLogRec.GPSSpeed And NextSpeed <= wkDriveLogRec.GPSSpeed Then
                                             ' On an equal distance the smaller base wins, because
                                             ' the comparison is strict.
-                                            If Math.Abs(wkDriveLogRec.GPSSpeed - idxPre) > Math.Abs(wkDriveLogRec.GPSSpeed - idxNext) Then
+                                            If Math.Abs(wkDriveLogRec.GPSSpeed - PreSpeed) > Math.Abs(wkDriveLogRec.GPSSpeed - NextSpeed) Then
                                                 Return pulsBases(idxPulse)
                                             Else
                                                 Return pulsBases(idxPulse - 1)
@@ -181,15 +181,15 @@ Partial Public Class Main
                         backGPSSpeed = wkDriveLogRec.GPSSpeed
                         backGPSReading = CBool(wkDriveLogRec.GPSStatus)
                     End If
-                    If wkDriveLogRec.Pulse > 0 And w_RateInited = False Then
-                        w_RateInited = True
+                    If wkDriveLogRec.Pulse > 0 And IsPulseFound = False Then
+                        IsPulseFound = True
                     End If
                 Next
             Next
         Next
         ' If pulses were seen but no record qualified, the configured default is used. If no
         ' pulses were seen at all, or the array is empty, -1 is returned, meaning unknown.
-        If w_RateInited Then
+        If IsPulseFound Then
             Return My.Settings.DefaultSpeedPulseBase
         Else
             Return -1

@@ -357,16 +357,16 @@ Partial Public Class Main
                     End If
 
                     '履歴の編集
-                    Dim Tempflag As Boolean = False
+                    Dim IsInHistory As Boolean = False
                     ' This keeps a five-slot most-recent-first history. If the path is already in
                     ' slot 3, slots 3 and 2 take the values of 2 and 1, and slot 1 gets the path,
                     ' giving [path, old1, old2, old4, old5]. If the path is new, every slot shifts
                     ' down one and the old slot 5 is dropped.
                     For i = historyCount To 1 Step -1
-                        If strDirectoryPath = My.Settings.Item("DirectoryHistory" & i) Then Tempflag = True
-                        If Tempflag And i > 1 Then My.Settings.Item("DirectoryHistory" & i) = My.Settings.Item("DirectoryHistory" & i - 1)
+                        If strDirectoryPath = My.Settings.Item("DirectoryHistory" & i) Then IsInHistory = True
+                        If IsInHistory And i > 1 Then My.Settings.Item("DirectoryHistory" & i) = My.Settings.Item("DirectoryHistory" & i - 1)
                     Next
-                    If Not Tempflag Then
+                    If Not IsInHistory Then
                         For i = historyCount To 2 Step -1
                             My.Settings.Item("DirectoryHistory" & i) = My.Settings.Item("DirectoryHistory" & i - 1)
                         Next

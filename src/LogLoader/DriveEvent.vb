@@ -364,23 +364,23 @@ Public Class DriveEvent
                         ' One event per run of consecutive over-threshold records. It is listed
                         ' when created, then updated in place to the record, axis and value with
                         ' the largest magnitude.
-                        Dim IsUpDate As Boolean = False
+                        Dim IsUpdate As Boolean = False
                         If IsGSensorWarning = True Then
                             '過去に同区間の検出を行っている
                             If Math.Abs(wkGSensorDriveEvent.WarnValue) < Math.Abs(GSensorValue) Then
                                 '過去に計測された値より大きい検出値の場合次に参照される為のインスタンスの最大値を書き換える
-                                IsUpDate = True
+                                IsUpdate = True
                             Else
                                 'それ以外は参照元の最大値として書きグポイントが正当でない為更新しない
                             End If
                         Else
                             '過去に同区間の検出を行っていない
-                            IsUpDate = True
+                            IsUpdate = True
                             wkGSensorDriveEvent = New DriveEvent
                             lstDriveEvents.Add(wkGSensorDriveEvent)
                         End If
 
-                        If IsUpDate Then
+                        If IsUpdate Then
                             wkGSensorDriveEvent.DriveEventType = emEventType.GSensor
                             wkGSensorDriveEvent.DriveLogRecord = wkRecord
                             wkGSensorDriveEvent.Parent = wkDrive
