@@ -654,7 +654,7 @@ Public Class ASFMoviePlayManager
                 Dim wkGraph As FilgraphManager = wkPLData.Graph
                 Dim wkEvent As IMediaEvent = TryCast(wkPLData.Graph, IMediaEvent)
 
-                Dim wkLongParam1 As Integer, wkLongParam2 As Integer
+                Dim wkLongParam1 As Integer
                 Do While wkGraph IsNot Nothing AndAlso wkEvent IsNot Nothing
 
                     Try
@@ -678,7 +678,7 @@ Public Class ASFMoviePlayManager
                             End If
                         ' Clip completed. MoveNext rebuilds the graph and uses the Forms timer, so
                         ' it is marshalled onto the panel's UI thread.
-                        Case 1
+                        Case DirectShowEventCode.EC_COMPLETE
                             objPanel.Invoke(New MoveNextDelegate(AddressOf MoveNext))
                             Exit Do
                         ' Any other completion code ends the watch without moving on.

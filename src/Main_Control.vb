@@ -384,8 +384,6 @@ Partial Public Class Main
     End Function
 
     Private Sub ShowGrids(wkDrives() As LogLoader.Drive)
-        Dim flag As Boolean = False
-        Dim OldSpeedPulseBase As Integer = -1
         ' Scroll bars are turned off while rows are added and set back to vertical afterwards.
         Me.gridFileList.ScrollBars = ScrollBars.None
         Me.gridSpeedGapEventList.ScrollBars = ScrollBars.None

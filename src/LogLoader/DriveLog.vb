@@ -17,7 +17,7 @@ Namespace LogLoader
         Dim _DriveMovieFilePath As String
         Dim _DriveRecorderType As emDriveRecorderType = emDriveRecorderType.None
         Dim _DriveLogRecords() As DriveLogRecord
-        Dim _Parent As Object
+        Dim _Parent As Drive
 
         Public Enum emSoundLoadState
             UnLoad = 0

@@ -76,16 +76,16 @@ Namespace LogLoader
                 ' more, left and right each have their own field.
                 If arrLogParts.Length < 11 Then
                     ' ウインカー
-                    _LeftWinkers = CBool(arrLogParts(8) = "L")
-                    _RightWinkers = CBool(arrLogParts(8) = "R")
+                    _LeftWinkers = (arrLogParts(8) = "L")
+                    _RightWinkers = (arrLogParts(8) = "R")
                     ' ブレーキ
-                    _Brake = CBool(arrLogParts(9) = "S")
+                    _Brake = (arrLogParts(9) = "S")
                 Else
                     ' ウインカー
-                    _LeftWinkers = CBool(arrLogParts(8) = "L")
-                    _RightWinkers = CBool(arrLogParts(9) = "R")
+                    _LeftWinkers = (arrLogParts(8) = "L")
+                    _RightWinkers = (arrLogParts(9) = "R")
                     ' ブレーキ
-                    _Brake = CBool(arrLogParts(10) = "S")
+                    _Brake = (arrLogParts(10) = "S")
 
                     ' For IR1000, field 11 is the pulse count. For other types, field 11 is the
                     ' gear (B means reverse) and field 12 is the pulse count. A non-numeric pulse
@@ -100,7 +100,7 @@ Namespace LogLoader
                     Else
                         ' ギアBACK・他
                         If arrLogParts.Length >= 12 Then
-                            _Back = CBool((arrLogParts(11) = "B"))
+                            _Back = (arrLogParts(11) = "B")
 
                             ' パルス数
                             If arrLogParts.Length >= 13 Then
