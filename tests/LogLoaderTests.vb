@@ -25,7 +25,7 @@ Public Class LogLoaderTests
         Return intSpeeds.Select(Function(s, i) LogFolder.Line(#1/1/2024 10:00:00 AM#.AddSeconds(i), s)).ToArray()
     End Function
 
-    ' Job 17: the calls a calling program makes: load a trip by number, detect, save and read back
+    ' The calls a calling program makes: load a trip by number, detect, save and read back
     ' its info (a later save replaces an earlier one) and events; a saved level stays fixed when
     ' the thresholds change.
     <Fact>

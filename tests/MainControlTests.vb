@@ -1,7 +1,7 @@
 Public Class MainControlTests
     Inherits MainTestBase
 
-    ' Job 4: play/pause, fast forward, rewind, next and previous clip and the track bar, for both
+    ' Play/pause, fast forward, rewind, next and previous clip and the track bar, for both
     ' players. A quick resume replaces the IR1000 clip watcher; holding the track bar keeps
     ' playback paused until release.
     <Theory>
@@ -39,7 +39,7 @@ Public Class MainControlTests
         Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
     End Sub
 
-    ' Job 5: a file row plays its clip; an event row plays from the event time (.mov: less
+    ' A file row plays its clip; an event row plays from the event time (.mov: less
     ' AlertBackwardSecond).
     <Theory>
     <InlineData(".asf", 7)>
@@ -55,7 +55,7 @@ Public Class MainControlTests
         Assert.Equal(intPosition, Player(frm).GetCurrentPosition())
     End Sub
 
-    ' Job 14: a folder mixing IR1000 and IR2000 logs is refused with its message.
+    ' A folder mixing IR1000 and IR2000 logs is refused with its message.
     <Fact>
     Public Sub MixedRecorderTypesAreRefused()
         Folder.AddLog("20240101", #1/1/2024 10:00:00 AM#, LogFolder.Speeds(3, 30), ".asf")

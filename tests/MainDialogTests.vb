@@ -9,7 +9,7 @@ Public Class MainDialogTests
         End Get
     End Property
 
-    ' Job 6: the speed source menu and the pulse base dialog (presets, own value, empty, 0 or
+    ' The speed source menu and the pulse base dialog (presets, own value, empty, 0 or
     ' pasted text refused).
     <Fact>
     Public Sub SpeedSourceAndPulseBase()
@@ -42,7 +42,7 @@ Public Class MainDialogTests
         Assert.Equal(32, Drives(0).SpeedPulseBase)
     End Sub
 
-    ' Job 7: the options are saved to the settings; an empty, 0 or pasted text pulse base is
+    ' The options are saved to the settings; an empty, 0 or pasted text pulse base is
     ' refused; the folder button chooses the data folder.
     <Fact>
     Public Sub OptionsAreSaved()

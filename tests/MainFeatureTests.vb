@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Public Class MainFeatureTests
     Inherits MainTestBase
 
-    ' Job 8: the thresholds are shown and saved to the registry, and the open folder is reloaded
+    ' The thresholds are shown and saved to the registry, and the open folder is reloaded
     ' with them.
     <Fact>
     Public Sub ThresholdsAreSavedAndTheFolderReloaded()
@@ -23,7 +23,7 @@ Public Class MainFeatureTests
         Assert.Equal(0, frm.gridSpeedOverEventList.Rows.Count)
     End Sub
 
-    ' Job 8: for a calling program in NormalMode with AuthLevel 0 nothing is editable or saved.
+    ' For a calling program in NormalMode with AuthLevel 0 nothing is editable or saved.
     <Fact>
     Public Sub NormalModeAtAuthLevelZeroSavesNothing()
         Dim d As New EventConfigDialog With {.ShowMode = EventConfigDialog.emShowMode.NormalMode, .AuthLevel = 0}
@@ -39,7 +39,7 @@ Public Class MainFeatureTests
         Assert.Null(Registry.CurrentUser.OpenSubKey("Software\IRecoManager\EventParam").GetValue("LimitSpeed"))
     End Sub
 
-    ' Job 9: the version dialog opens from the menu and from the company label, with no version
+    ' The version dialog opens from the menu and from the company label, with no version
     ' outside ClickOnce.
     <Fact>
     Public Sub VersionDialogOpensFromMenuAndLabel()
@@ -55,7 +55,7 @@ Public Class MainFeatureTests
         Assert.DoesNotContain("[Ver.", frm.Text)
     End Sub
 
-    ' Job 10: the selected clip's movie and log are copied into DefaultDataDirectory\yyyyMMdd,
+    ' The selected clip's movie and log are copied into DefaultDataDirectory\yyyyMMdd,
     ' once.
     <Fact>
     Public Sub CopyClipIntoDataFolder()
@@ -71,7 +71,7 @@ Public Class MainFeatureTests
         Assert.Contains("既に保存されています", Messages.Single())
     End Sub
 
-    ' Job 11: IR2000 movie change cycles full view and the four quarters with their overlays.
+    ' IR2000 movie change cycles full view and the four quarters with their overlays.
     <Fact>
     Public Sub MovieChangeCyclesQuarters()
         frm = OpenTrip(Folder, ".mov")
@@ -90,7 +90,7 @@ Public Class MainFeatureTests
         Assert.All(objNumbers, Sub(n) Assert.True(n.Visible))
     End Sub
 
-    ' Job 12: the map zoom steps within 1..19 and is kept in the settings.
+    ' The map zoom steps within 1..19 and is kept in the settings.
     <Fact>
     Public Sub MapZoomStaysWithinLimits()
         frm = StartMain()
@@ -103,7 +103,7 @@ Public Class MainFeatureTests
         Assert.Equal(1, Settings.MapSize)
     End Sub
 
-    ' Job 13: trips given by number are read back from their drive.txt and event.csv.
+    ' Trips given by number are read back from their drive.txt and event.csv.
     <Fact>
     Public Sub EventModeReadsSavedTrips()
         Dim intSpeeds() As Integer = {30, 30, 50, 50, 30}
@@ -122,7 +122,7 @@ Public Class MainFeatureTests
         Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
     End Sub
 
-    ' Job 13: the messages for a missing key, a missing DataSavePath folder, a non-numeric number
+    ' The messages for a missing key, a missing DataSavePath folder, a non-numeric number
     ' and a missing trip.
     <Fact>
     Public Sub EventModeRefusals()
@@ -144,7 +144,7 @@ Public Class MainFeatureTests
         Assert.Contains("指定された運行情報の動画が存在しません。運行番号：9", wkStart(Folder.Path, "9"))
     End Sub
 
-    ' Job 15: with ffmpeg.exe beside the program, each IR2000 movie's sound is extracted and queued
+    ' With ffmpeg.exe beside the program, each IR2000 movie's sound is extracted and queued
     ' for the sound player. A clip whose sound is not queued yet plays silent, and its own sound
     ' joins once it is.
     <Fact>
@@ -176,7 +176,7 @@ Public Class MainFeatureTests
         Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, objSoundPlayer.playState)
     End Sub
 
-    ' Job 16: closing from the menu stops playback.
+    ' Closing from the menu stops playback.
     <Fact>
     Public Sub CloseMenuStopsPlayback()
         frm = OpenTrip(Folder)

@@ -1,7 +1,7 @@
 Public Class MainPlayTests
     Inherits MainTestBase
 
-    ' Job 2: a folder picked from the history combo is grouped into one trip, listed, its events
+    ' A folder picked from the history combo is grouped into one trip, listed, its events
     ' detected, the pulse base estimated, the history kept and the first clip started.
     <Fact>
     Public Sub OpenFolderListsFilesEventsAndStartsFirstClip()
@@ -19,7 +19,7 @@ Public Class MainPlayTests
         Assert.Equal(emPlayState.Playing, Player(frm).PlayState)
     End Sub
 
-    ' Job 2: a folder with no log and movie pair is refused with a message.
+    ' A folder with no log and movie pair is refused with a message.
     <Fact>
     Public Sub FolderWithoutPairIsRefused()
         File.WriteAllText(Path.Combine(Folder.Path, "20240101.txt"), LogFolder.Line(#1/1/2024#, 30))
@@ -30,7 +30,7 @@ Public Class MainPlayTests
         Assert.Equal(0, frm.cmbOpenFileName.Items.Count)
     End Sub
 
-    ' Job 3: each tick shows the record at the play position: time, speed, G values, lamps,
+    ' Each tick shows the record at the play position: time, speed, G values, lamps,
     ' speed-over colour, graphs, play time and the selected file row.
     <Fact>
     Public Sub PlayingShowsTheCurrentRecord()

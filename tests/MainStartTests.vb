@@ -1,7 +1,7 @@
 Public Class MainStartTests
     Inherits MainTestBase
 
-    ' Job 1: the viewer starts with its history, the 7-segment speed font, the graph lines and the
+    ' The viewer starts with its history, the 7-segment speed font, the graph lines and the
     ' map page.
     <Fact>
     Public Sub StartShowsHistoryFontGraphsAndMap()

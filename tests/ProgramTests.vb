@@ -8,7 +8,7 @@ Public Class ProgramTests
         End Using
     End Function
 
-    ' Jobs 1 and 16 as a user runs them: ValneLin.exe opens its main window, and "終了" in the
+    ' As a user runs it: ValneLin.exe opens its main window, and "終了" in the
     ' menu ends the program with its settings saved.
     <Fact>
     Public Sub StartAndCloseFromMenuSavesSettings()
